@@ -422,6 +422,7 @@ Partial Class frmMain
         Me.Font = My.MySettings.Default.SelFontSize
         Me.ForeColor = My.MySettings.Default.SelForeColor
         Me.MaximizeBox = False
+        Me.Menu = Me.mnuMain
         Me.Name = "frmMain"
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.Text = My.MySettings.Default.AppTitle

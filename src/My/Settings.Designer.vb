@@ -1062,6 +1062,93 @@ Namespace My
                 Me("FrmMain_GrandeTreeRowSize") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property MaxLogLines() As Integer
+            Get
+                Return CType(Me("MaxLogLines"),Integer)
+            End Get
+            Set(value As Integer)
+                Me("MaxLogLines") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property User() As User
+            Get
+                Return CType(Me("User"),User)
+            End Get
+            Set(value As User)
+                Me("User") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property DownloadDir() As String
+            Get
+                Return CType(Me("DownloadDir"),String)
+            End Get
+            Set(value As String)
+                Me("DownloadDir") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("false")>  _
+        Public Property DaisyDownload() As Boolean
+            Get
+                Return CType(Me("DaisyDownload"),Boolean)
+            End Get
+            Set(value As Boolean)
+                Me("DaisyDownload") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property NonSelBackColor() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("NonSelBackColor"),Global.System.Drawing.Color)
+            End Get
+            Set(value As Global.System.Drawing.Color)
+                Me("NonSelBackColor") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property NonSelForeColor() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("NonSelForeColor"),Global.System.Drawing.Color)
+            End Get
+            Set(value As Global.System.Drawing.Color)
+                Me("NonSelForeColor") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("start")>  _
+        Public Property Command() As String
+            Get
+                Return CType(Me("Command"),String)
+            End Get
+            Set(value As String)
+                Me("Command") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property MacAddressRestService() As String
+            Get
+                Return CType(Me("MacAddressRestService"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

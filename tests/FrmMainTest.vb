@@ -1,0 +1,62 @@
+''' <summary>
+''' The main window, as frmLogin opens it after a sign-in at the lending service's stand-in.
+''' </summary>
+Public Class FrmMainTest
+
+    Private Function testi(nodi As TreeNodeCollection) As String()
+        Return nodi.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub LAlberoSegueLeSpunteEIComandi()
+        Using servizio As New Servizio()
+            servizio.Accedi("mario.rossi", "segreta")
+            DorvoTec.Login.doLogon()
+            Dim finestra As New DorvoTec.frmMain()
+            finestra.Show()
+            Dim libro = finestra.TreeViewLibri.Nodes(0)
+            Assert.True(finestra.btnScaricaRALVEVAN.Visible)
+            Assert.EndsWith(" 5", finestra.btnScaricaRALVEVAN.Text)
+
+            libro.Nodes(1).ForeColor = Color.Gray
+            libro.Checked = False
+            Assert.False(libro.Nodes(0).Checked Or libro.Nodes(1).Checked)
+            libro.Checked = True
+            Assert.True(libro.Nodes(0).Checked)
+            Assert.False(libro.Nodes(1).Checked)
+            libro.Nodes(0).Checked = False
+            Assert.False(libro.Checked)
+
+            finestra.btnSeleziona.PerformClick()
+            Assert.True(libro.Checked And libro.Nodes(0).Checked)
+            Assert.False(finestra.TreeViewLibri.Nodes(1).Checked)
+            finestra.btnExpand.PerformClick()
+            Assert.True(libro.IsExpanded And finestra.TreeViewLibri.Nodes(2).IsExpanded)
+            finestra.btnExpand.PerformClick()
+            Assert.False(libro.IsExpanded)
+
+            finestra.mnuMain.MenuItems(0).MenuItems(0).PerformClick()
+            Assert.True(finestra.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EliminaEAggiornaRicaricanoLElenco()
+        Using servizio As New Servizio(), finestre As New Finestre()
+            servizio.Accedi("mario.rossi", "segreta")
+            DorvoTec.Login.doLogon()
+            Dim finestra As New DorvoTec.frmMain()
+            finestra.Show()
+            finestra.TreeViewLibri.Nodes(1).Checked = False
+            finestra.TreeViewLibri.Nodes(2).Checked = False
+            finestra.btnElimina.PerformClick()
+            Assert.Equal({"I Malavoglia ", "Notiziario nr. 02 del 2013"}, testi(finestra.TreeViewLibri.Nodes))
+
+            finestra.TreeViewLibri.Nodes.Clear()
+            finestra.btnAggiorna.PerformClick()
+            Assert.Equal({"I Malavoglia ", "Notiziario nr. 02 del 2013"}, testi(finestra.TreeViewLibri.Nodes))
+            finestra.Close()
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,15 @@
+Imports System.IO
+
+Public Class UtilityTest
+
+    <Fact>
+    Public Sub IlPercorsoDelPlayerELaPrimaRigaPath()
+        Dim cartella = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Environment.SetEnvironmentVariable("windir", cartella)
+        File.WriteAllText(Path.Combine(cartella, "RalvevanPlayer.ini"), "[player]" & vbCrLf & "path=/opt/player" & vbCrLf & "path=/altro" & vbCrLf)
+        Assert.Equal("/opt/player", DorvoTec.Utility.getRalvevanPlayerInstallPath())
+        File.WriteAllText(Path.Combine(cartella, "RalvevanPlayer.ini"), "[player]" & vbCrLf & "Path=/opt/player" & vbCrLf)
+        Assert.Equal("", DorvoTec.Utility.getRalvevanPlayerInstallPath())
+    End Sub
+
+End Class
