@@ -22,4 +22,25 @@ Public Class SettingsTest
         DorvoTec.Settings.setColor()
     End Sub
 
+    <Fact>
+    Public Sub IlSalvataggioConservaIValoriPredefiniti()
+        DorvoTec.My.Settings.Save()
+        Dim riletti As New DorvoTec.My.MySettings()
+        Assert.Equal("4.1", riletti.Version)
+        Assert.Equal("RalvevanPlayer.ini", riletti.RalvevanPlayerINI)
+        Assert.Equal(Color.Black.ToArgb(), riletti.Nero.ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub IlTemaSceltoRicoloraLaFinestraAperta()
+        Dim login = DorvoTec.My.MyProject.Forms.frmLogin
+        login.Show()
+        DorvoTec.My.Settings.Colori = "Colori5"
+        DorvoTec.Settings.setColor()
+        Assert.Equal(Color.Black.ToArgb(), login.btnOK.BackColor.ToArgb())
+        DorvoTec.My.Settings.Colori = "Colori1"
+        DorvoTec.Settings.setColor()
+        login.Close()
+    End Sub
+
 End Class
