@@ -12,16 +12,16 @@ Namespace My
 
         Private Sub MySettings_PropertyChanged(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs) Handles Me.PropertyChanged
             For Each finestra As Form In System.Windows.Forms.Application.OpenForms
-                ReadBindings(finestra)
+                ReadBindings(finestra, e.PropertyName)
             Next
         End Sub
 
-        Private Shared Sub ReadBindings(ByVal controllo As Control)
+        Private Shared Sub ReadBindings(ByVal controllo As Control, ByVal impostazione As String)
             For Each legame As Binding In controllo.DataBindings
-                legame.ReadValue()
+                If legame.BindingMemberInfo.BindingField = impostazione Then legame.ReadValue()
             Next
             For Each figlio As Control In controllo.Controls
-                ReadBindings(figlio)
+                ReadBindings(figlio, impostazione)
             Next
         End Sub
 
