@@ -8,12 +8,9 @@ Public Class SettingsTest
     End Sub
 
     <Fact>
-    Public Sub IlTemaColori5EBiancoSuNeroConDimensioniGrandiAncheNellaFinestraAperta()
-        Dim login = DorvoTec.My.MyProject.Forms.frmLogin
-        login.Show()
+    Public Sub IlTemaColori5EBiancoSuNeroConDimensioniGrandi()
         DorvoTec.My.Settings.Colori = "Colori5"
         DorvoTec.Settings.setColor()
-        Assert.Equal(Color.Black.ToArgb(), login.btnOK.BackColor.ToArgb())
         With DorvoTec.My.Settings
             Assert.Equal(Color.Black, .SelBackColor)
             Assert.Equal(Color.White, .SelForeColor)
@@ -23,7 +20,6 @@ Public Class SettingsTest
             .Colori = "Colori1"
         End With
         DorvoTec.Settings.setColor()
-        login.Close()
     End Sub
 
     <Fact>
@@ -33,6 +29,18 @@ Public Class SettingsTest
         Assert.Equal("4.1", riletti.Version)
         Assert.Equal("RalvevanPlayer.ini", riletti.RalvevanPlayerINI)
         Assert.Equal(Color.Black.ToArgb(), riletti.Nero.ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub IlTemaSceltoRicoloraLaFinestraAperta()
+        Dim login = DorvoTec.My.MyProject.Forms.frmLogin
+        login.Show()
+        DorvoTec.My.Settings.Colori = "Colori5"
+        DorvoTec.Settings.setColor()
+        Assert.Equal(Color.Black.ToArgb(), login.btnOK.BackColor.ToArgb())
+        DorvoTec.My.Settings.Colori = "Colori1"
+        DorvoTec.Settings.setColor()
+        login.Close()
     End Sub
 
 End Class
