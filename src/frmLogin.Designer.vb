@@ -28,6 +28,8 @@ Partial Class frmLogin
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
+        ' Mono's NotifyIcon(IContainer) leaves the container out, so the form would not dispose the icon.
+        Me.components.Add(Me.NotifyIcon1)
         Me.Cancel = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label2 = New System.Windows.Forms.Label()

@@ -81,6 +81,8 @@ Partial Class frmMain
         Me.BtnScarica = New System.Windows.Forms.Button()
         Me.GroupBoxImage = New System.Windows.Forms.GroupBox()
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
+        ' Mono's NotifyIcon(IContainer) leaves the container out, so the form would not dispose the icon.
+        Me.components.Add(Me.NotifyIcon1)
         Me.GroupBoxTreeView = New System.Windows.Forms.GroupBox()
         Me.StatusStrip1.SuspendLayout()
         Me.GroupBoxButtons.SuspendLayout()

@@ -5,7 +5,7 @@ Imports System.Reflection
 Public Class AvvioTest
 
     <Fact>
-    Public Sub LaFinestraDiAccessoSiApreDallAvvioDelProgramma()
+    Public Sub LaFinestraDiAccessoSiApreDallAvvioDelProgrammaEEsciToglieLIcona()
         Dim app As New DorvoTec.My.MyApplication()
         Dim tipo = GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase)
         GetType(DorvoTec.My.MyApplication).GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
@@ -18,7 +18,10 @@ Public Class AvvioTest
                      {login.btnOK.Text, login.btnSettings.Text, login.Cancel.Text, login.Label1.Text, login.Label2.Text, login.chkSavePassword.Text})
         Assert.Equal("*"c, login.txtPassword.PasswordChar)
         Assert.True(login.StatusStrip1.Visible)
-        login.Close()
+        Dim iconaTolta = False
+        AddHandler login.NotifyIcon1.Disposed, Sub() iconaTolta = True
+        login.Cancel.PerformClick()
+        Assert.True(login.IsDisposed And iconaTolta)
     End Sub
 
 End Class
