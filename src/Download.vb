@@ -34,20 +34,32 @@ Public Class Download
     Public Shared Function start(elenco As TreeNodeCollection, emptyHTMLDocument As HtmlDocument) As Boolean
         Dim result As Boolean
 
-        notifyIcon.Visible = True
-        notifyIcon.BalloonTipTitle = " Download files "
-        notifyIcon.BalloonTipText = "Download in corso. Premerere 'Arresta' per interrompere."
-        notifyIcon.ShowBalloonTip(200)
-        totaliProgressBar(elenco)
+        aggiornaFinestra(Sub()
+                             notifyIcon.Visible = True
+                             notifyIcon.BalloonTipTitle = " Download files "
+                             notifyIcon.BalloonTipText = "Download in corso. Premerere 'Arresta' per interrompere."
+                             notifyIcon.ShowBalloonTip(200)
+                             totaliProgressBar(elenco)
+                         End Sub)
         result = elaboraNodiSelezionati(elenco, emptyHTMLDocument)
         If result = False Then
             commitAll(elenco)
         End If
         bgwDownload.ReportProgress(100)
-        statusLabel.Text = "Attività di download completata"
+        aggiornaFinestra(Sub() statusLabel.Text = "Attività di download completata")
 
         Return result
     End Function
+
+    ' The download runs on the BackgroundWorker's thread: the window, its tree and its tray icon
+    ' are changed on the window's own thread.
+    Private Shared Sub aggiornaFinestra(modifica As MethodInvoker)
+        If statusLabel.Owner IsNot Nothing AndAlso statusLabel.Owner.InvokeRequired Then
+            statusLabel.Owner.Invoke(modifica)
+        Else
+            modifica()
+        End If
+    End Sub
 
     Private Shared Sub totaliProgressBar(elenco As TreeNodeCollection)
         Dim libro, capitolo, totalNodes As Integer
@@ -94,7 +106,7 @@ Public Class Download
         If Not percorsoCompleto.StartsWith(cartellaCompleta, StringComparison.OrdinalIgnoreCase) OrElse percorsoCompleto.Length <= cartellaCompleta.Length Then
             Throw New IOException("Nome file non valido: " & localFilename)
         End If
-        Dim outStream As FileStream = New FileStream(percorsoFile, FileMode.OpenOrCreate, FileAccess.Write)
+        Dim outStream As FileStream = New FileStream(percorsoFile, FileMode.Create, FileAccess.Write)
         outStream.Write(inbuf, 0, bytesToRead)
         outStream.Close()
     End Sub
@@ -217,7 +229,7 @@ Public Class Download
                         chapter.setDownloaded(True)
                         capitoliScaricatiLibro = capitoliScaricatiLibro + 1
                     End If
-                    nodoLibro.ForeColor = coloreScaricato
+                    aggiornaFinestra(Sub() nodoLibro.ForeColor = coloreScaricato)
                     If tipoDownload = "L" Then
                         If elaboraNodiSelezionati(nodoLibro.Nodes, emptyHTMLDocument) Then
                             If commitFullBook(book.getId, book.getTitle) Then
@@ -227,7 +239,8 @@ Public Class Download
                         End If
                     End If
                 Catch ex As Exception
-                    If ex.Message <> "The remote server returned an error: (404) Not Found." Then
+                    Dim risposta = TryCast(TryCast(ex, WebException)?.Response, HttpWebResponse)
+                    If risposta Is Nothing OrElse risposta.StatusCode <> HttpStatusCode.NotFound Then
                         bgwDownload.CancelAsync()
                         Logging.addLog("Download: Bloccato per errore " & ex.Message, "E - Libro: " & book.getTitle & " - Capitolo: " & location)
                         MsgBox("Errore:" & ex.Message, MsgBoxStyle.SystemModal, My.Settings.AppTitle)
@@ -293,11 +306,13 @@ Public Class Download
         response = request.GetResponse()
         responseStream = response.GetResponseStream()
 
-        ReDim byteBuffer(CInt(response.ContentLength))
+        ' Without a Content-Length (-1, as in a chunked reply) the buffer starts at 64 KB and grows
+        ' when full, and the file's own percentage stays at 0.
+        ReDim byteBuffer(If(response.ContentLength < 0, 65535, CInt(response.ContentLength)))
         freebuf = byteBuffer.Length
         progressivoFile = 0
 
-        bytesToRead = CInt(response.ContentLength)
+        bytesToRead = If(response.ContentLength < 0, Integer.MaxValue, CInt(response.ContentLength))
 
         While freebuf > 0
             Dim bytesRead As Integer
@@ -325,6 +340,10 @@ Public Class Download
             End If
             progressivoFile = progressivoFile + bytesRead
             freebuf = freebuf - bytesRead
+            If freebuf = 0 Then
+                ReDim Preserve byteBuffer(2 * byteBuffer.Length - 1)
+                freebuf = byteBuffer.Length - progressivoFile
+            End If
 
             Try
                 percBufferParziale = progressivoFile * (100 / bytesToRead)
@@ -341,12 +360,14 @@ Public Class Download
                     bgwDownload.ReportProgress(CInt(progressivo + percBufferProgressivo))
                 End If
             End If
-            notifyIcon.Text = " Download in progress " & CInt(progressivo + percBufferProgressivo) & "%   "
-            If tipo = "C" Then
-                statusLabel.Text = CInt(percBufferParziale) & "%   " & libro.getTitle.Trim & " - " & capitolo.getTitle
-            Else
-                statusLabel.Text = "Scaricamento di:" & libro.getTitle & "    " & CInt(percBufferParziale) & "%"
-            End If
+            aggiornaFinestra(Sub()
+                                 notifyIcon.Text = " Download in progress " & CInt(progressivo + percBufferProgressivo) & "%   "
+                                 If tipo = "C" Then
+                                     statusLabel.Text = CInt(percBufferParziale) & "%   " & libro.getTitle.Trim & " - " & capitolo.getTitle
+                                 Else
+                                     statusLabel.Text = "Scaricamento di:" & libro.getTitle & "    " & CInt(percBufferParziale) & "%"
+                                 End If
+                             End Sub)
         End While
         responseStream.Close()
         If daisyFile = False Then
@@ -434,9 +455,9 @@ Public Class Download
             Else
                 dataStr += "&all=false"
                 dataStr += "&book_id=" + bookId
-                dataStr += "&book=" + bookTitle
+                dataStr += "&book=" + Uri.EscapeDataString(bookTitle)
                 If chapter <> "" Then
-                    dataStr += "&chapter=" + chapter
+                    dataStr += "&chapter=" + Uri.EscapeDataString(chapter)
                 End If
                 If filename <> "" Then
                     dataStr += "&file=" + filename

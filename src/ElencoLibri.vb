@@ -105,8 +105,7 @@ Public Class ElencoLibri
     Public Shared Sub popolaAlbero(ByVal elenco As TreeNodeCollection, ByVal nomeNodo As String)
         Try
             elenco.Clear()
-            ' Declared outside the loop, so it keeps the prefix of the last URL read, even one
-            ' from an earlier book.
+            ' Emptied for each book, so a book with no URL gets no magazine number.
             Dim szPrefix As String = ""
 
             Dim nodes As XmlNodeList = xDocDownload.GetElementsByTagName(nomeNodo)
@@ -114,15 +113,15 @@ Public Class ElencoLibri
             Dim libroNode As XmlNode
 
             For Each libroNode In nodes
+                szPrefix = ""
 
                 Dim book As New TreeNode
                 Dim libro As New Book
                 Dim szSuffix As String
                 Dim szId As String = ""
 
-                ' Any attribute is taken to mean an id exists; without one GetNamedItem returns
-                ' Nothing and the whole fill stops.
-                If libroNode.Attributes.Count > 0 Then
+                ' A book without an id attribute keeps an empty id.
+                If libroNode.Attributes.GetNamedItem("id") IsNot Nothing Then
                     szSuffix = "(" + libroNode.Attributes.GetNamedItem("id").InnerText + ")"
                     szId = libroNode.Attributes.GetNamedItem("id").InnerText
                 End If
@@ -139,9 +138,9 @@ Public Class ElencoLibri
                         If bookChildNode.Name = "urls" Then
                             Dim bookUrlNode As XmlNode
                             For Each bookUrlNode In bookChildNode.ChildNodes
-                                ' Any url whose type is not marker goes to setUrlDaisy; a url with
-                                ' no type attribute stops the fill.
-                                If bookUrlNode.Attributes.GetNamedItem("type").InnerText = "marker" Then
+                                ' Any url whose type is not marker, or that has no type, goes to
+                                ' setUrlDaisy.
+                                If bookUrlNode.Attributes.GetNamedItem("type")?.InnerText = "marker" Then
                                     libro.setUrlMarker(bookUrlNode.InnerText)
                                     Dim szFolderName As String = Utility.specialChars(libro.getTitle() & "_" & libro.getId())
                                     Dim szRemoteName As String
@@ -192,13 +191,13 @@ Public Class ElencoLibri
                                         cop.setTitle(capitoloNode.InnerText)
                                     End If
                                     If capitoloNode.Name = "urls" Then
-                                        Dim conta As Integer = capitoloNode.ChildNodes.Count
+                                        Dim conta As Integer = capitoloNode.SelectNodes("*[@type='mp3']").Count
                                         Dim ctr As Integer = 0
                                         Dim bookUrlNode As XmlNode
 
                                         For Each bookUrlNode In capitoloNode.ChildNodes
-                                            ctr += 1
-                                            If bookUrlNode.Attributes.GetNamedItem("type").InnerText = "mp3" Then
+                                            If bookUrlNode.Attributes.GetNamedItem("type")?.InnerText = "mp3" Then
+                                                ctr += 1
                                                 cop.setUrlMp3(bookUrlNode.InnerText)
                                                 Dim szFolderName As String = Utility.specialChars(libro.getTitle() & "_" & libro.getId())
                                                 Dim szRemoteName As String
@@ -246,9 +245,8 @@ Public Class ElencoLibri
                                                 chapter.ImageKey = "capitolo"
                                                 chapter.SelectedImageKey = chapter.ImageKey
 
-                                                ' The chapter is added only while handling its last
-                                                ' url, and only when that url is an mp3; otherwise
-                                                ' it never appears in the tree.
+                                                ' The chapter is added while handling its last mp3
+                                                ' url, whatever urls follow it.
                                                 If ctr = conta Then
                                                     ' Chapters already on disk start unchecked so they
                                                     ' are not fetched again.

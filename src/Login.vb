@@ -138,12 +138,13 @@ Public Class Login
             ' Covers timeouts, connection failures and non-2xx statuses; the exception text is
             ' shown unchanged.
             MsgBox(we.Message, MsgBoxStyle.OkOnly, My.Settings.AppTitle)
+            If we.Response IsNot Nothing Then we.Response.Close()
             doLogon = False
         End Try
     End Function
     ''' <summary>
-    ''' Sends the ids of the checked top-level books in elenco to the Clear URL. The function name
-    ''' is only ever assigned False, so every path returns False.
+    ''' Sends the ids of the checked top-level books in elenco to the Clear URL. Returns True once
+    ''' the service has answered; every other path returns False.
     ''' </summary>
     Public Shared Function doClear(ByVal elenco As TreeNodeCollection) As Boolean
 
@@ -199,6 +200,8 @@ Public Class Login
             Dim stream As Stream = aRequest.GetRequestStream()
             stream.Write(data, 0, data.Length)
             stream.Close()
+            aRequest.GetResponse().Close()
+            doClear = True
         Catch we As WebException
             ' Every WebException gets the same fixed message; the exception details are not shown
             ' or logged.

@@ -307,14 +307,15 @@ Public Class Settings
         'HKCU/Software
         yourKey = Registry.CurrentUser.OpenSubKey("Software", True)
         Try
-            yourKey.CreateSubKey("VB and VBA Program Settings")
+            yourKey.CreateSubKey("VB and VBA Program Settings").Close()
         Catch ex As Exception
 
         End Try
         'HKCU/Software/VB and VBA Program Settings
+        yourKey.Close()
         yourKey = Registry.CurrentUser.OpenSubKey("Software\VB and VBA Program Settings", True)
         Try
-            yourKey.CreateSubKey("cilpdwn")
+            yourKey.CreateSubKey("cilpdwn").Close()
         Catch ex As Exception
 
         End Try
@@ -322,7 +323,7 @@ Public Class Settings
         yourKey2 = Registry.CurrentUser.OpenSubKey("Software\VB and VBA Program Settings\cilpdwn", True)
         'HKCU/Software/VB and VBA Program Settings/cilpdwn/settings
         Try
-            yourKey2.CreateSubKey("Settings")
+            yourKey2.CreateSubKey("Settings").Close()
         Catch ex As Exception
 
         End Try

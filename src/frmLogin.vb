@@ -64,6 +64,7 @@ Public Class frmLogin
             ' Cancel from the main window brings this login form back; any other result closes the
             ' application.
             If fm.ShowDialog = DialogResult.Cancel Then
+                fm.Dispose()
                 Me.Show()
             Else
                 ' user request application's closing
@@ -147,6 +148,7 @@ Public Class frmLogin
         txtUserName.Text = fs.txtUserName.Text
         txtPassword.Text = fs.txtPassword.Text
         chkSavePassword.Checked = fs.CheckMemorizza.Checked
+        fs.Dispose()
 
         Me.PerformAutoScale()
     End Sub

@@ -24,8 +24,7 @@ Public Class frmMain
         Dim newVersionStatus As Boolean = ElencoLibri.getVersion()
         If newVersionStatus Then
             btnScaricaRALVEVAN.Visible = True
-            ' The version number is appended to the button's current text each time this runs.
-            btnScaricaRALVEVAN.Text += " " + ElencoLibri.getVersionNr()
+            btnScaricaRALVEVAN.Text = "Nuova versione " + ElencoLibri.getVersionNr()
         Else
             btnScaricaRALVEVAN.Visible = False
         End If
@@ -71,6 +70,7 @@ Public Class frmMain
         Else
             Me.Activate()
         End If
+        SettForm.Dispose()
     End Sub
     Private Sub disattivaPulsanti()
         CheckBoxDaisy.Visible = False
@@ -111,29 +111,27 @@ Public Class frmMain
         Me.UseWaitCursor = True
         Me.Cursor = Cursors.WaitCursor
         Call disattivaPulsanti()
+        Download.init(Me.BGWDownload, Me.StatusLabel, Me.NotifyIcon1, Me.CheckBoxDaisy.Checked)
         BGWDownload.RunWorkerAsync("OK")
     End Sub
     Private Sub btnArresta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArresta.Click
-        ' CancelAsync only asks the worker to stop. The buttons come back at once, while
-        ' RunWorkerCompleted still follows later.
+        ' CancelAsync only asks the worker to stop. The buttons come back in RunWorkerCompleted,
+        ' once it has.
         BGWDownload.CancelAsync()
         Me.UseWaitCursor = False
-        Call attivaPulsanti()
+        btnArresta.Visible = False
         Me.Cursor = Cursors.Default
     End Sub
 
 
     Private Sub BGWDownload_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BGWDownload.DoWork
-        Me.UseWaitCursor = True
-        Download.init(Me.BGWDownload, Me.StatusLabel, Me.NotifyIcon1, Me.CheckBoxDaisy.Checked)
+        ' No control is touched here, on the worker's thread: the click set the wait cursor and
+        ' RunWorkerCompleted brings back the buttons, the cursor and the tray text.
         ' When Download.start returns True, setting e.Cancel makes RunWorkerCompleted see
         ' e.Cancelled and show the cancelled balloon.
         If Download.start(Me.TreeViewLibri.Nodes, Me.emptyHTMLDocument) Then
             e.Cancel = True
         End If
-        Call attivaPulsanti()
-        NotifyIcon1.Text = "DorvoTec"
-        Me.UseWaitCursor = False
     End Sub
 
     Private Sub BGWDownload_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BGWDownload.ProgressChanged
@@ -235,8 +233,8 @@ Public Class frmMain
         Me.BtnScarica.Cursor = Cursors.Default
     End Sub
     Private Sub BtnScarica_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnScarica.MouseLeave
-        BtnScarica.UseWaitCursor = True
-        BtnScarica.Cursor = Cursors.WaitCursor
+        BtnScarica.UseWaitCursor = Me.UseWaitCursor
+        BtnScarica.Cursor = Me.Cursor
     End Sub
 
     Private Sub TreeViewLibri_BeforeCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TreeViewLibri.BeforeCheck
@@ -261,13 +259,13 @@ Public Class frmMain
                 Me.NotifyIcon1.BalloonTipTitle = " Eliminazione dei libri prenotati "
                 Me.NotifyIcon1.BalloonTipText = " Operazione in corso..."
                 Me.NotifyIcon1.ShowBalloonTip(100)
-                ' When clearing the bookings fails, a fresh logon is tried, and the list is still
-                ' reloaded if it succeeds.
+                ' Once the bookings are cleared the list is read again from the service. When
+                ' clearing fails, a fresh logon is tried, and the list is still reloaded if it succeeds.
                 If Login.doClear(TreeViewLibri.Nodes) Then
                     Me.NotifyIcon1.BalloonTipTitle = " Aggiornamento in corso "
                     Me.NotifyIcon1.BalloonTipText = " Operazione completata"
                     Me.NotifyIcon1.ShowBalloonTip(100)
-                    frmMain_Load(sender, e)
+                    If Login.doLogon() Then frmMain_Load(sender, e)
                 ElseIf Login.doLogon() Then
                     Me.NotifyIcon1.BalloonTipTitle = " Aggiornamento in corso "
                     Me.NotifyIcon1.BalloonTipText = " Operazione completata"
@@ -275,6 +273,7 @@ Public Class frmMain
                     frmMain_Load(sender, e)
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, My.Settings.AppTitle)
             End Try
         End If
     End Sub

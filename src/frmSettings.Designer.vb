@@ -208,10 +208,10 @@ Partial Class frmSettings
         Me.Colori9.AccessibleName = "Nero-Rosso-Grande"
         Me.Colori9.BackColor = My.MySettings.Default.Nero
         Me.Colori9.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", My.MySettings.Default, "Nero", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.Colori9.DataBindings.Add(New System.Windows.Forms.Binding("Font", My.MySettings.Default, "Grande", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.Colori9.DataBindings.Add(New System.Windows.Forms.Binding("Font", My.MySettings.Default, "Grandissimo", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.Colori9.DataBindings.Add(New System.Windows.Forms.Binding("ForeColor", My.MySettings.Default, "Rosso", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.Colori9.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Colori9.Font = My.MySettings.Default.Grande
+        Me.Colori9.Font = My.MySettings.Default.Grandissimo
         Me.Colori9.ForeColor = My.MySettings.Default.Rosso
         Me.Colori9.Location = New System.Drawing.Point(256, 91)
         Me.Colori9.Margin = New System.Windows.Forms.Padding(4)

@@ -5,7 +5,7 @@ Public Class ElencoLibriTest
     Private Const Risposta As String = "<?xml version=""1.0""?><ralvevan><books>" &
         "<book id=""12""><title>Il fu Mattia Pascal</title><urls><url type=""marker"">http://s/d?file=B12/marker.txt</url></urls><chapters>" &
         "<chapter><title>Capitolo primo</title><urls><url type=""mp3"">http://s/d?file=B12/cap1a.mp3</url><url type=""mp3"">http://s/d?file=B12/cap1b.mp3</url></urls></chapter>" &
-        "<chapter><title>Capitolo secondo</title><urls><url type=""mp3"">http://s/d?file=B12/cap2.mp3</url></urls></chapter>" &
+        "<chapter><title>Capitolo secondo</title><urls><url type=""mp3"">http://s/d?file=B12/cap2.mp3</url><url type=""daisy"">http://s/d?file=B12/cap2.smil</url></urls></chapter>" &
         "</chapters></book></books><magazines>" &
         "<book id=""21""><title>Notiziario</title><urls><url type=""marker"">http://s/d?file=Notiziario-13-02/marker.txt</url></urls><chapters>" &
         "<chapter><title>Editoriale</title><urls><url type=""mp3"">http://s/d?file=Notiziario-13-02/edit.mp3</url></urls></chapter>" &

@@ -55,8 +55,42 @@ Public Class FrmMainTest
             finestra.TreeViewLibri.Nodes.Clear()
             finestra.btnAggiorna.PerformClick()
             Assert.Equal({"I Malavoglia ", "Notiziario nr. 02 del 2013"}, testi(finestra.TreeViewLibri.Nodes))
+            Assert.True(DorvoTec.Login.doClear(finestra.TreeViewLibri.Nodes))
             finestra.Close()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScaricaLavoraSenzaToccareIControlliEArrestaRidaIComandiAllaFine()
+        Using servizio As New Servizio(), finestre As New Finestre()
+            servizio.Accedi("mario.rossi", "segreta")
+            DorvoTec.Login.doLogon()
+            Dim finestra As New DorvoTec.frmMain()
+            finestra.Show()
+            ' As .NET under a debugger: a control touched from another thread throws.
+            Control.CheckForIllegalCrossThreadCalls = True
+            Try
+                finestra.BtnScarica.PerformClick()
+                attendi(finestra)
+                Assert.True(IO.File.Exists(IO.Path.Combine(servizio.Cartella, "MyRalvevan", "downloaded", "Notiziario_2013_02", "edit.mp3")))
+
+                finestra.BtnScarica.PerformClick()
+                finestra.btnArresta.PerformClick()
+                Assert.False(finestra.BtnScarica.Visible)
+                attendi(finestra)
+                Assert.True(finestra.BtnScarica.Visible)
+            Finally
+                Control.CheckForIllegalCrossThreadCalls = False
+            End Try
+            Assert.Empty(finestre.Testi)
+            finestra.Close()
+        End Using
+    End Sub
+
+    Private Sub attendi(finestra As DorvoTec.frmMain)
+        Do While finestra.BGWDownload.IsBusy
+            Application.DoEvents()
+        Loop
     End Sub
 
 End Class

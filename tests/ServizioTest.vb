@@ -20,6 +20,37 @@ Public Class ServizioTest
         End Using
     End Function
 
+    ' A server of the test's own: it streams flusso.mp3, 70000 "a" (more than the 64 KB a download
+    ' without a length starts with), and answers any other file with a 404 described in Italian.
+    Private Function altroServer() As Net.HttpListener
+        Dim porta As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        porta.Start()
+        Dim ascolto As New Net.HttpListener()
+        ascolto.Prefixes.Add("http://127.0.0.1:" & CType(porta.LocalEndpoint, Net.IPEndPoint).Port & "/")
+        porta.Stop()
+        ascolto.Start()
+        Dim lavoro As New Threading.Thread(
+            Sub()
+                Try
+                    Do
+                        Dim ctx = ascolto.GetContext()
+                        If ctx.Request.QueryString("file").EndsWith("flusso.mp3") Then
+                            Dim dati = Text.Encoding.UTF8.GetBytes(New String("a"c, 70000))
+                            ctx.Response.SendChunked = True
+                            ctx.Response.OutputStream.Write(dati, 0, dati.Length)
+                        Else
+                            ctx.Response.StatusCode = 404
+                            ctx.Response.StatusDescription = "File non trovato"
+                        End If
+                        ctx.Response.Close()
+                    Loop
+                Catch ex As Exception
+                End Try
+            End Sub) With {.IsBackground = True}
+        lavoro.Start()
+        Return ascolto
+    End Function
+
     ' Leaves checked only the book at indice and, of its chapters, those listed.
     Private Sub scegli(nodi As TreeNodeCollection, indice As Integer, ParamArray capitoli As Integer())
         For Each libro As TreeNode In nodi
@@ -65,6 +96,7 @@ Public Class ServizioTest
             DorvoTec.Login.doLogon()
             Dim nodi = elenco()
             scegli(nodi, 0, 0)
+            CType(nodi(0).Nodes(0).Tag, DorvoTec.Chapter).setTitle("Capitolo uno & due")
             Assert.False(scarica(nodi, False))
 
             Dim libro = Path.Combine(servizio.Cartella, "MyRalvevan", "downloaded", "Il_fu_Mattia_Pascal_12")
@@ -73,9 +105,9 @@ Public Class ServizioTest
             Assert.False(File.Exists(Path.Combine(libro, "cap2.mp3")))
             Assert.Equal(Color.Gray, nodi(0).Nodes(0).ForeColor)
             Dim commit = File.ReadAllText(servizio.FileCommit)
-            Assert.Contains("utente=mario.rossi mac=00-00-00-00-00-00 all=false book_id=12 book=Il fu Mattia Pascal chapter=Capitolo primo file=cap1a.mp3", commit)
-            Assert.Contains("chapter=Capitolo primo file=cap1b.mp3", commit)
-            Assert.Contains("book_id=12 book=Il fu Mattia Pascal chapter=Capitolo primo" & Environment.NewLine, commit)
+            Assert.Contains("utente=mario.rossi mac=00-00-00-00-00-00 all=false book_id=12 book=Il fu Mattia Pascal chapter=Capitolo uno & due file=cap1a.mp3", commit)
+            Assert.Contains("chapter=Capitolo uno & due file=cap1b.mp3", commit)
+            Assert.Contains("book_id=12 book=Il fu Mattia Pascal chapter=Capitolo uno & due" & Environment.NewLine, commit)
         End Using
     End Sub
 
@@ -96,25 +128,28 @@ Public Class ServizioTest
     End Sub
 
     <Fact>
-    Public Sub UnFileMancanteNonFermaIlDownloadEArrestaLoFerma()
-        Using servizio As New Servizio(), finestre As New Finestre()
+    Public Sub UnFileMancanteNonFermaIlDownloadQuelloSenzaLunghezzaArrivaEArrestaLoFerma()
+        Using servizio As New Servizio(), finestre As New Finestre(), altro = altroServer()
             servizio.Accedi("mario.rossi", "segreta")
             DorvoTec.Login.doLogon()
             Dim nodi = elenco()
             scegli(nodi, 0, 0, 1)
-            Dim mancante As New DorvoTec.Chapter()
+            Dim mancante As New DorvoTec.Chapter(), flusso As New DorvoTec.Chapter()
             mancante.setTitle("Capitolo primo")
-            mancante.setUrlMp3(DorvoTec.My.Settings.LogonUrl.Replace("logon.php", "download.xml?file=B12/mancante.mp3"))
+            mancante.setUrlMp3(altro.Prefixes.First() & "download.xml?file=B12/mancante.mp3")
             nodi(0).Nodes(0).Tag = mancante
+            flusso.setTitle("Capitolo secondo")
+            flusso.setUrlMp3(altro.Prefixes.First() & "download.xml?file=B12/flusso.mp3")
+            nodi(0).Nodes(1).Tag = flusso
             Assert.False(scarica(nodi, False))
             Dim libro = Path.Combine(servizio.Cartella, "MyRalvevan", "downloaded", "Il_fu_Mattia_Pascal_12")
-            Assert.True(File.Exists(Path.Combine(libro, "cap2.mp3")))
+            Assert.Equal(New String("a"c, 70000), File.ReadAllText(Path.Combine(libro, "flusso.mp3")))
             Assert.Contains("(404)", Assert.Single(finestre.Testi))
 
-            File.Delete(Path.Combine(libro, "cap2.mp3"))
+            File.Delete(Path.Combine(libro, "flusso.mp3"))
             scegli(nodi, 0, 1)
             Assert.True(scarica(nodi, False, True))
-            Assert.False(File.Exists(Path.Combine(libro, "cap2.mp3")))
+            Assert.False(File.Exists(Path.Combine(libro, "flusso.mp3")))
         End Using
     End Sub
 

@@ -178,7 +178,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://www.updates.example/files/dorvotec.exe")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.updates.example/files/dorvotec.exe")>  _
         Public Property NewVersionUrl() As String
             Get
                 Return CType(Me("NewVersionUrl"),String)

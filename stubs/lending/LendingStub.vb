@@ -32,7 +32,11 @@ Module LendingStub
                 rispondi(ctx)
             Catch ex As Exception
                 Console.WriteLine("Errore: " & ex.Message)
-                ctx.Response.StatusCode = 500
+                Try
+                    ctx.Response.StatusCode = 500
+                Catch
+                    ' A client that stopped a download half way already has its headers.
+                End Try
             End Try
             ctx.Response.Close()
         Loop
