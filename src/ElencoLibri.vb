@@ -105,15 +105,13 @@ Public Class ElencoLibri
     Public Shared Sub popolaAlbero(ByVal elenco As TreeNodeCollection, ByVal nomeNodo As String)
         Try
             elenco.Clear()
-            ' Emptied for each book, so a book with no URL gets no magazine number.
-            Dim szPrefix As String = ""
-
             Dim nodes As XmlNodeList = xDocDownload.GetElementsByTagName(nomeNodo)
 
             Dim libroNode As XmlNode
 
             For Each libroNode In nodes
-                szPrefix = ""
+                ' Empty for each book, so a book with no URL gets no magazine number.
+                Dim szPrefix As String = ""
 
                 Dim book As New TreeNode
                 Dim libro As New Book
