@@ -10,10 +10,7 @@ Public Class FrmMainTest
     <Fact>
     Public Sub LAlberoSegueLeSpunteEIComandi()
         Using servizio As New Servizio()
-            servizio.Accedi("mario.rossi", "segreta")
-            DorvoTec.Login.doLogon()
-            Dim finestra As New DorvoTec.frmMain()
-            finestra.Show()
+            Dim finestra = servizio.finestraPrincipale()
             Dim libro = finestra.TreeViewLibri.Nodes(0)
             Assert.True(finestra.btnScaricaRALVEVAN.Visible)
             Assert.EndsWith(" 5", finestra.btnScaricaRALVEVAN.Text)
@@ -43,10 +40,7 @@ Public Class FrmMainTest
     <Fact>
     Public Sub EliminaEAggiornaRicaricanoLElenco()
         Using servizio As New Servizio(), finestre As New Finestre()
-            servizio.Accedi("mario.rossi", "segreta")
-            DorvoTec.Login.doLogon()
-            Dim finestra As New DorvoTec.frmMain()
-            finestra.Show()
+            Dim finestra = servizio.finestraPrincipale()
             finestra.TreeViewLibri.Nodes(1).Checked = False
             finestra.TreeViewLibri.Nodes(2).Checked = False
             finestra.btnElimina.PerformClick()
@@ -63,10 +57,7 @@ Public Class FrmMainTest
     <Fact>
     Public Sub ScaricaLavoraSenzaToccareIControlliEArrestaRidaIComandiAllaFine()
         Using servizio As New Servizio(), finestre As New Finestre()
-            servizio.Accedi("mario.rossi", "segreta")
-            DorvoTec.Login.doLogon()
-            Dim finestra As New DorvoTec.frmMain()
-            finestra.Show()
+            Dim finestra = servizio.finestraPrincipale()
             ' As .NET under a debugger: a control touched from another thread throws.
             Control.CheckForIllegalCrossThreadCalls = True
             Try

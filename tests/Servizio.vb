@@ -12,11 +12,15 @@ Friend Class Servizio
     Public ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly processo As Process
 
-    Public Sub New()
+    Public Shared Function portaLibera() As Integer
         Dim ascolto As New TcpListener(Net.IPAddress.Loopback, 0)
         ascolto.Start()
-        Dim porta = CType(ascolto.LocalEndpoint, Net.IPEndPoint).Port
+        portaLibera = CType(ascolto.LocalEndpoint, Net.IPEndPoint).Port
         ascolto.Stop()
+    End Function
+
+    Public Sub New()
+        Dim porta = portaLibera()
         Dim bin = Path.GetDirectoryName(GetType(Servizio).Assembly.Location)
         Dim radice = Path.GetFullPath(Path.Combine(bin, "..", "..", "..", ".."))
         processo = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}"" ""{3}""",
@@ -34,6 +38,14 @@ Friend Class Servizio
     Public Sub Accedi(utente As String, password As String)
         DorvoTec.Settings.setLoginParameters(utente, password, False)
     End Sub
+
+    ' Signs mario.rossi in and shows the main window, as frmLogin does.
+    Public Function finestraPrincipale() As DorvoTec.frmMain
+        Accedi("mario.rossi", "segreta")
+        DorvoTec.Login.doLogon()
+        finestraPrincipale = New DorvoTec.frmMain()
+        finestraPrincipale.Show()
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         processo.Kill()

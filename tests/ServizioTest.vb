@@ -23,11 +23,8 @@ Public Class ServizioTest
     ' A server of the test's own: it streams flusso.mp3, 70000 "a" (more than the 64 KB a download
     ' without a length starts with), and answers any other file with a 404 described in Italian.
     Private Function altroServer() As Net.HttpListener
-        Dim porta As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        porta.Start()
         Dim ascolto As New Net.HttpListener()
-        ascolto.Prefixes.Add("http://127.0.0.1:" & CType(porta.LocalEndpoint, Net.IPEndPoint).Port & "/")
-        porta.Stop()
+        ascolto.Prefixes.Add("http://127.0.0.1:" & Servizio.portaLibera() & "/")
         ascolto.Start()
         Dim lavoro As New Threading.Thread(
             Sub()
