@@ -182,7 +182,7 @@ Public Class Download
                                 If el.InnerHtml = location Then
                                     stringhe = New Char(0) {}
                                     stringhe(0) = "#"
-                                    chapter.setUrlDaisy(book.getUrlDaisy.Replace("ncc.html", el.GetAttribute("href").ToString.Replace("about:", "")).Split(stringhe)(0))
+                                    chapter.setUrlDaisy(book.getUrlDaisy.Replace("ncc.html", el.GetAttribute("href").Replace("about:", "")).Split(stringhe)(0))
                                     urlDaisy = chapter.getUrlDaisy
                                     Exit For
                                 End If

@@ -97,7 +97,7 @@ Public Class Login
             Dim st As Stream = aRequest.GetResponse().GetResponseStream()
             Dim reader As New StreamReader(st)
             ' The whole body is read before Abort on the request releases the connection.
-            Dim strResp As String = reader.ReadToEnd().ToString
+            Dim strResp As String = reader.ReadToEnd()
             reader.Close()
 
             aRequest.Abort()

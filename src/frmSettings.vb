@@ -5,7 +5,7 @@ Public Class frmSettings
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
 
         'salva anche i parametri proxy
-        Settings.setProxyParameters(CType(chkProxyServer.Checked, Boolean), CStr(txtProxyUserName.Text), CStr(txtProxyPassword.Text), CStr(txtProxyDomain.Text), CStr(txtProxyServer.Text), CStr(txtProxyPort.Text))
+        Settings.setProxyParameters(chkProxyServer.Checked, txtProxyUserName.Text, txtProxyPassword.Text, txtProxyDomain.Text, txtProxyServer.Text, txtProxyPort.Text)
 
         ' Proxy values are handed to Settings before save is called, and the download path goes to
         ' the registry only after it.
