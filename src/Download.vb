@@ -113,20 +113,16 @@ Public Class Download
 
 
     Private Shared Function elaboraNodiSelezionati(elenco As TreeNodeCollection, emptyHTMLDocument As HtmlDocument) As Boolean
-        Dim capitolo, libro, capitoloDaisy As Integer
-        Dim nodoLibro, nodoCapitolo As TreeNode
+        Dim libro As Integer
+        Dim nodoLibro As TreeNode
         Dim tipoDownload As String
         Dim book As Book
         Dim chapter As Chapter
         Dim nomeFilePerDaisy, urlDaisy As String
-        Dim stringhe() As Char
-        Dim location, nomeDirectory, fName As String
+        Dim location, nomeDirectory As String
         Dim temp As String
         Dim namesSingoloFileArray As String() = New String(20) {}
-        Dim fileNameSingoloFile As String
-        Dim fileUrlSingoloFile As String
 
-        capitoloDaisy = 0
         book = New Book()
         chapter = New Chapter()
         tipoDownload = ""
@@ -139,17 +135,13 @@ Public Class Download
                     tipoDownload = "L"
                     capitoliScaricatiLibro = 0
                     capitoliScaricabiliLibro = nodoLibro.Nodes.Count
-                    book = New Book()
                     book = nodoLibro.Tag
-                    fileUrlSingoloFile = book.getUrlMarker()
-                    namesSingoloFileArray(0) = fileUrlSingoloFile
+                    namesSingoloFileArray(0) = book.getUrlMarker()
                     urlDaisy = book.getUrlDaisy
                     location = book.getTitle & "(" & book.getId & ")"
                     chapter = Nothing
                 Else
                     tipoDownload = "C"
-                    chapter = New Chapter()
-                    book = New Book()
                     chapter = CType(nodoLibro.Tag, Chapter)
                     namesSingoloFileArray = chapter.getUrlMp3
                     urlDaisy = chapter.getUrlDaisy
@@ -180,9 +172,7 @@ Public Class Download
                         If Not IsNothing(elements) Then
                             For Each el As HtmlElement In elements
                                 If el.InnerHtml = location Then
-                                    stringhe = New Char(0) {}
-                                    stringhe(0) = "#"
-                                    chapter.setUrlDaisy(book.getUrlDaisy.Replace("ncc.html", el.GetAttribute("href").Replace("about:", "")).Split(stringhe)(0))
+                                    chapter.setUrlDaisy(book.getUrlDaisy.Replace("ncc.html", el.GetAttribute("href").Replace("about:", "")).Split("#"c)(0))
                                     urlDaisy = chapter.getUrlDaisy
                                     Exit For
                                 End If

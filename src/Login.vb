@@ -125,7 +125,7 @@ Public Class Login
                     Logging.addLog("ElencoLibri: nessun libro prenotato", "I")
                     doLogon = False
                     Dim frm = New frmNoBooking
-                    Dim dlgresult = frm.ShowDialog()
+                    frm.ShowDialog()
                 End If
             Else ' Accesso non ok
                 ' The whole response body goes to the log at level "E".
@@ -155,7 +155,7 @@ Public Class Login
         Dim ascii = New ASCIIEncoding()
         Dim msg = "Impossibile cancellare le prenotazioni"
 
-        Dim book As New Book
+        Dim book As Book
         Dim codiciLibri = ""
         ' Only the direct items of elenco are visited. Child nodes are never descended into, and
         ' the Level = 0 test keeps only root nodes.
@@ -163,7 +163,6 @@ Public Class Login
             Dim t = elenco(C1)
             If t.Checked Then
                 If t.Level = 0 Then
-                    book = New Book
                     ' Tag must hold a Book. Otherwise the implicit conversion throws here, outside
                     ' the Try, and the exception reaches the caller.
                     book = t.Tag

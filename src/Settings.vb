@@ -422,8 +422,7 @@ Public Class Settings
                 Return ""
             End Try
         End If
-        Dim returnFolder As String = Settings.getMyDocumentsDir + "\MyRalvevan\xml"
-        Return returnFolder
+        Return Settings.getMyDocumentsDir + "\MyRalvevan\xml"
     End Function
 
     Public Shared Function getMyDownloadDir() As String
@@ -443,8 +442,7 @@ Public Class Settings
                 Return ""
             End Try
         End If
-        Dim returnFolder As String = Settings.getMyDocumentsDir + "\MyRalvevan\downloaded"
-        Return returnFolder
+        Return Settings.getMyDocumentsDir + "\MyRalvevan\downloaded"
     End Function
 
     Public Shared Function getMyDownloadDir(subDir As String) As String

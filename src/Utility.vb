@@ -11,7 +11,6 @@ Public Class Utility
     End Function
 
     Public Shared Function launchBrowser(ByVal url As String) As Boolean
-        Dim result As Boolean = False
         Try
             System.Diagnostics.Process.Start(url.Trim())
         Catch ex As Exception

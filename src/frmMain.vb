@@ -315,8 +315,7 @@ Public Class frmMain
     Private Sub TreeViewLibri_AfterCheck(sender As Object, e As TreeViewEventArgs) Handles TreeViewLibri.AfterCheck
         Dim node As TreeNode = e.Node
         Dim bIsBook As Boolean = False
-        Dim fColor As New Color
-        fColor = Color.Gray
+        Dim fColor As Color = Color.Gray
 
         If node.Tag Is Nothing Then
             Exit Sub

@@ -38,8 +38,6 @@ Public Class frmSettings
     'carica le impostazioni del form opzioni
     Private Sub frmSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim strColori As String
-
         ' Credentials are shown only when AutomaticLogon is on. Otherwise the boxes stay empty and
         ' CheckMemorizza stays unchecked.
         If My.Settings.AutomaticLogon Then
@@ -57,10 +55,9 @@ Public Class frmSettings
         txtProxyPort.Text = My.Settings.ProxyPort
         txtProxyUserName.Text = My.Settings.ProxyUserName
         txtProxyPassword.Text = Settings.getProxyPassword()
-        strColori = My.Settings.Colori
         ' Replays the click on the stored theme button so its handler runs again and writes the
         ' same name back. A value matching no case applies no theme here.
-        Select Case strColori
+        Select Case My.Settings.Colori
             Case "Colori1"
                 Colori1.PerformClick()
             Case "Colori2"
@@ -91,8 +88,6 @@ Public Class frmSettings
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Refresh()
         txtPathDest.Text = Settings.getDownloadFileDir()
-
-        Return
 
     End Sub
 
