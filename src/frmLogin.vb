@@ -164,14 +164,14 @@ Public Class frmLogin
 
     Private Sub txtUserName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUserName.KeyPress
         ' activating OK Button with "Enter" pressed
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             btnOK.PerformClick()
         End If
     End Sub
 
     Private Sub txtPassword_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPassword.KeyPress
         ' activating OK Button with "Enter" pressed
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             btnOK.PerformClick()
         End If
     End Sub
