@@ -278,8 +278,7 @@ Public Class frmMain
         End If
     End Sub
     Private Sub frmMain_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        If TreeViewLibri.Focus Then
-        End If
+        TreeViewLibri.Focus()
     End Sub
 
     Private Sub btnAggiorna_Click(sender As Object, e As EventArgs) Handles btnAggiorna.Click
@@ -325,11 +324,11 @@ Public Class frmMain
             ' detached until the cascade is done and then re-attached at the end.
             RemoveHandler TreeViewLibri.AfterCheck, AddressOf TreeViewLibri_AfterCheck
             If bIsBook = True Then
-                For i = 0 To node.Nodes.Count - 1 Step 1
+                For i = 0 To node.Nodes.Count - 1
                     If node.Checked = True Then
                         ' Chapters drawn in gray stay unchecked when their book is checked.
                         ' Unchecking a book always unchecks every chapter.
-                        node.Nodes(i).Checked = If(node.Nodes(i).ForeColor <> fColor, True, False)
+                        node.Nodes(i).Checked = node.Nodes(i).ForeColor <> fColor
                     Else
                         node.Nodes(i).Checked = False
                     End If
@@ -338,7 +337,7 @@ Public Class frmMain
                 Dim parentNode As TreeNode = node.Parent
                 If Not parentNode Is Nothing Then
                     Dim bCheckState As Boolean = False
-                    For j = 0 To parentNode.Nodes.Count - 1 Step 1
+                    For j = 0 To parentNode.Nodes.Count - 1
                         If parentNode.Nodes(j).Checked = True Then
                             bCheckState = True
                             Exit For
