@@ -121,7 +121,7 @@ Public Class Download
         Dim nomeFilePerDaisy, urlDaisy As String
         Dim location, nomeDirectory As String
         Dim temp As String
-        Dim namesSingoloFileArray As String() = New String(20) {}
+        Dim urlSingoliFile As String() = New String(20) {}
 
         book = New Book()
         chapter = New Chapter()
@@ -136,14 +136,14 @@ Public Class Download
                     capitoliScaricatiLibro = 0
                     capitoliScaricabiliLibro = nodoLibro.Nodes.Count
                     book = nodoLibro.Tag
-                    namesSingoloFileArray(0) = book.getUrlMarker()
+                    urlSingoliFile(0) = book.getUrlMarker()
                     urlDaisy = book.getUrlDaisy
                     location = book.getTitle & "(" & book.getId & ")"
                     chapter = Nothing
                 Else
                     tipoDownload = "C"
                     chapter = CType(nodoLibro.Tag, Chapter)
-                    namesSingoloFileArray = chapter.getUrlMp3
+                    urlSingoliFile = chapter.getUrlMp3
                     urlDaisy = chapter.getUrlDaisy
                     location = chapter.getTitle
                     book = CType(nodoLibro.Parent.Tag, Book)
@@ -182,8 +182,8 @@ Public Class Download
                 End If
 
                 Try
-                    For singoloFile = 0 To namesSingoloFileArray.Length - 2
-                        If IsNothing(namesSingoloFileArray(singoloFile)) Then
+                    For singoloFile = 0 To urlSingoliFile.Length - 2
+                        If IsNothing(urlSingoliFile(singoloFile)) Then
                             Exit For
                         End If
 
@@ -205,7 +205,7 @@ Public Class Download
                             nomeDirectory = Utility.specialChars(book.getTitle & "_" & temp)
                         End If
                         '------Fine parte addizionata per creazione path daisy
-                        If scaricaSingoloFile(tipoDownload, False, namesSingoloFileArray(singoloFile), book, chapter) Then
+                        If scaricaSingoloFile(tipoDownload, False, urlSingoliFile(singoloFile), book, chapter) Then
                             Return True
                         End If
                     Next

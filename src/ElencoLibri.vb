@@ -113,7 +113,7 @@ Public Class ElencoLibri
                 ' Empty for each book, so a book with no URL gets no magazine number.
                 Dim szPrefix As String = ""
 
-                Dim book As New TreeNode
+                Dim nodoLibro As New TreeNode
                 Dim libro As New Book
                 Dim szSuffix As String
                 Dim szId As String = ""
@@ -181,12 +181,12 @@ Public Class ElencoLibri
                             Dim bookChaptersNode As XmlNode
                             Dim capitoloNode As XmlNode
                             For Each bookChaptersNode In bookChildNode.ChildNodes
-                                Dim chapter As New TreeNode
-                                Dim cop As New Chapter
+                                Dim nodoCapitolo As New TreeNode
+                                Dim capitolo As New Chapter
 
                                 For Each capitoloNode In bookChaptersNode.ChildNodes
                                     If capitoloNode.Name = "title" Then
-                                        cop.setTitle(capitoloNode.InnerText)
+                                        capitolo.setTitle(capitoloNode.InnerText)
                                     End If
                                     If capitoloNode.Name = "urls" Then
                                         Dim conta As Integer = capitoloNode.SelectNodes("*[@type='mp3']").Count
@@ -196,7 +196,7 @@ Public Class ElencoLibri
                                         For Each bookUrlNode In capitoloNode.ChildNodes
                                             If bookUrlNode.Attributes.GetNamedItem("type")?.InnerText = "mp3" Then
                                                 ctr += 1
-                                                cop.setUrlMp3(bookUrlNode.InnerText)
+                                                capitolo.setUrlMp3(bookUrlNode.InnerText)
                                                 Dim szFolderName As String = Utility.specialChars(libro.getTitle() & "_" & libro.getId())
                                                 Dim szRemoteName As String
                                                 Dim szRemoteFolder As String
@@ -234,31 +234,31 @@ Public Class ElencoLibri
 
                                                 'ralvevan:///001Libri_parlati/download.xml?file=20130301/001Libri_parlati-13-02/709/CLP3-134/04-INAD.mp3
                                                 If System.IO.File.Exists(Settings.getMyDownloadDir(szFolderName) & "\" & szRemoteFolder) Then
-                                                    cop.setDownloaded(True)
-                                                    chapter.ForeColor = coloreScaricato
+                                                    capitolo.setDownloaded(True)
+                                                    nodoCapitolo.ForeColor = coloreScaricato
                                                 End If
 
-                                                chapter.Text = cop.getTitle()
-                                                chapter.Tag = cop
-                                                chapter.ImageKey = "capitolo"
-                                                chapter.SelectedImageKey = chapter.ImageKey
+                                                nodoCapitolo.Text = capitolo.getTitle()
+                                                nodoCapitolo.Tag = capitolo
+                                                nodoCapitolo.ImageKey = "capitolo"
+                                                nodoCapitolo.SelectedImageKey = nodoCapitolo.ImageKey
 
                                                 ' The chapter is added while handling its last mp3
                                                 ' url, whatever urls follow it.
                                                 If ctr = conta Then
                                                     ' Chapters already on disk start unchecked so they
                                                     ' are not fetched again.
-                                                    If Not cop.isDownloaded() Then
-                                                        chapter.Checked = True
+                                                    If Not capitolo.isDownloaded() Then
+                                                        nodoCapitolo.Checked = True
                                                     Else
-                                                        chapter.Checked = False
+                                                        nodoCapitolo.Checked = False
                                                     End If
 
-                                                    book.Nodes.Add(chapter)
+                                                    nodoLibro.Nodes.Add(nodoCapitolo)
                                                 End If
 
                                             Else
-                                                cop.setUrlDaisy(bookUrlNode.InnerText)
+                                                capitolo.setUrlDaisy(bookUrlNode.InnerText)
                                             End If
                                         Next
 
@@ -270,20 +270,20 @@ Public Class ElencoLibri
                         End If
                     Next
 
-                    book.Text = libro.getTitle() & " " & GetMagazineInfo(szPrefix)
-                    book.Tag = libro
+                    nodoLibro.Text = libro.getTitle() & " " & GetMagazineInfo(szPrefix)
+                    nodoLibro.Tag = libro
 
-                    book.ImageKey = "libro"
-                    book.SelectedImageKey = book.ImageKey
+                    nodoLibro.ImageKey = "libro"
+                    nodoLibro.SelectedImageKey = nodoLibro.ImageKey
 
                     If libro.isDownloaded() Then
-                        book.ForeColor = coloreScaricato
+                        nodoLibro.ForeColor = coloreScaricato
                     End If
 
                     ' Books always start checked, whatever the state of their chapters.
-                    book.Checked = True
+                    nodoLibro.Checked = True
 
-                    elenco.Add(book)
+                    elenco.Add(nodoLibro)
                 End If
             Next
         Catch ex As Exception
